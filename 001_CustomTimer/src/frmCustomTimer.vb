@@ -62,7 +62,7 @@ Public Class frmCustomTimer
 #Region "Menu Clicks - File > Exit..."
     Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
         tmrCustom.Dispose()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 #Region "Menu Clicks - File > Options..."

@@ -132,7 +132,7 @@ Public Class frmSetPrefs
                 ' at 8, so the name starts at 15 and gives "Bell.wav". If "Sounds" is not found,
                 ' InStr returns 0 and the name starts at the 7th character. Mid$ keeps at most 50
                 ' characters, so longer names are cut off.
-                frmCustomTimer.mnuFileSoundAlarm.Checked = True                     ' Enable check for menu item - Sound Custom Alarm
+                frmCustomTimer.mnuFileOptionsSoundAlarm.Checked = True                     ' Enable check for menu item - Sound Custom Alarm
                 ' find position of the word "Sounds"
                 lngSearchPos = InStr(ctmgstrCustomAlarm, "Sounds")                  ' Try to find the word Sounds in the text string
                 ' get start location of where the word Sounds is
@@ -147,14 +147,14 @@ Public Class frmSetPrefs
                 My.Settings.CustomAlarmName = strFileName                           ' Store the sound file name in My Settings variable
                 ' The empty-path branch disables this menu item, so it has to be turned back on
                 ' whenever a file is set.
-                frmCustomTimer.mnuFileSoundAlarm.Enabled = True                     ' Enable menu item - Sound Custom Alarm
+                frmCustomTimer.mnuFileOptionsSoundAlarm.Enabled = True                     ' Enable menu item - Sound Custom Alarm
                 My.Settings.Save()                                                  ' Save the settings.
 
             ElseIf My.Settings.CustomAlarm = "" Then                            ' If app text string is blank (empty)
                 ' uncheck the mnuFileSoundAlarm menu item [Sound Custom Alarm]
-                frmCustomTimer.mnuFileSoundAlarm.Checked = False            ' Menu item checkbox not displayed
+                frmCustomTimer.mnuFileOptionsSoundAlarm.Checked = False            ' Menu item checkbox not displayed
                 ' disable the item to play as it is blank now
-                frmCustomTimer.mnuFileSoundAlarm.Enabled = False
+                frmCustomTimer.mnuFileOptionsSoundAlarm.Enabled = False
                 ' Disable the alarm to play alarm sound for custom timer time expires
                 My.Settings.SoundCustomAlarm = False      ' Set the boolean flag to false
                 ' With no path saved, the custom alarm is switched off and its menu item cannot be

@@ -1242,7 +1242,7 @@ SkipLocalLblBackColor:
             tmrWwv.Start()
             Exit Sub
         ElseIf txtMonitor.Text = "17" Then
-            mgdblWwvTimerMinutes = 0
+            mgdblWwvTimerMinutes = 59
         ElseIf txtMonitor.Text = "18" Then
             mgdblWwvTimerMinutes = 58
         ElseIf txtMonitor.Text = "19" Then

@@ -182,7 +182,7 @@ Public Class frmOptions
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         My.Settings.Save()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
