@@ -103,3 +103,15 @@ Module Programs
         End Get
     End Property
 End Module
+
+Module Clicks
+    ''' <summary>Clicks a check box, radio button or button as the mouse does.</summary>
+    Public Sub Click(target As Control)
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Presses Tab, which moves on from the box and checks its entry.</summary>
+    Public Sub Tab(f As Form, from As Control)
+        f.SelectNextControl(from, True, True, True, True)
+    End Sub
+End Module

@@ -24,8 +24,11 @@ Module Ui
         Return t
     End Function
 
+    Private answerFailure As ExceptionDispatchInfo
+
     Public Sub Run(body As Action)
         Dim failure As ExceptionDispatchInfo = Nothing
+        answerFailure = Nothing
         Using done As New ManualResetEventSlim
             work.Add(Sub()
                          Try
@@ -38,6 +41,7 @@ Module Ui
                      End Sub)
             done.Wait()
         End Using
+        If answerFailure IsNot Nothing Then answerFailure.Throw()
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
@@ -75,7 +79,7 @@ Module Ui
     ''' </summary>
     Public Function Answer(ParamArray answers As Action(Of Form)()) As List(Of String)
         Dim captions As New List(Of String)
-        Dim seen As New List(Of Form)
+        Dim seen As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         Dim timer As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -84,7 +88,14 @@ Module Ui
                                            captions.Add(f.Text)
                                            Dim reply As Action(Of Form) = answers(captions.Count - 1)
                                            Dim window As Form = f
-                                           f.BeginInvoke(Sub() reply(window))
+                                           f.BeginInvoke(Sub()
+                                                             Try
+                                                                 reply(window)
+                                                             Catch ex As Exception
+                                                                 answerFailure = ExceptionDispatchInfo.Capture(ex)
+                                                                 window.Close()
+                                                             End Try
+                                                         End Sub)
                                            If captions.Count = answers.Length Then timer.Stop()
                                            Exit For
                                        End If

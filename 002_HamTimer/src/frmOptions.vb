@@ -15,6 +15,14 @@ Public Class frmOptions
         End If
     End Sub
 
+    ''' <summary>
+    ''' Each alarm box is checked as its entry is made. Mono checks every box again when the form
+    ''' closes, which would refuse the close for a box not used yet, so no box is checked then.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub frmOptions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
         Handles Me.FormClosing
 
@@ -183,6 +191,7 @@ Public Class frmOptions
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         My.Settings.Save()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>
