@@ -25,6 +25,8 @@ Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Restore Window Position
+        ' Mono centres a CenterScreen form after Load, which would undo the restored position.
+        Me.StartPosition = FormStartPosition.Manual
         Me.Location = My.Settings.MainWindowXY
 
         'Get Path for sound files
