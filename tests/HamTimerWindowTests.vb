@@ -48,6 +48,23 @@ Public Class HamTimerWindowTests
     End Sub
 
     <Fact>
+    Public Sub OpenWebPage_HandsThePageToTheDesktopsBrowser()
+        Ui.Run(Sub()
+                   Dim f = FreshHam()
+                   Dim opener As String = Recorder("xdg-open")
+                   Dim path As String = Environment.GetEnvironmentVariable("PATH")
+                   Environment.SetEnvironmentVariable("PATH", IO.Path.GetDirectoryName(opener) & ":" & path)
+                   Try
+                       f.mnuHelpOpenWebPage.PerformClick()
+                       Assert.True(Ui.WaitFor(Function() File.Exists(opener & ".args"), 5000))
+                       Assert.Equal("http://hamtimer.example/hamtimer.htm", File.ReadAllText(opener & ".args").Trim())
+                   Finally
+                       Environment.SetEnvironmentVariable("PATH", path)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheProgram_AndExitKeepsTheWindowPositionForTheNextStart()
         Ui.Run(Sub()
                    Dim f = FreshHam()

@@ -824,7 +824,9 @@ SkipLocalLblBackColor:
 
     End Sub
     Private Sub mnuHelpOpenWebPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpOpenWebPage.Click
-        NavigateWebURL("http://hamtimer.example/hamtimer.htm")
+        ' Mono cannot shell-open an address, so the desktop's opener is named; elsewhere the
+        ' fallback in NavigateWebURL opens it with the default browser.
+        NavigateWebURL("http://hamtimer.example/hamtimer.htm", "xdg-open")
 
     End Sub
     'ID Reminder Start/Stop Button Click Event

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace My
 
     'The application framework starts the program with the default instance of frmCustomTimer as its
-    'main form, and saves My.Settings when it shuts down.
+    'main form; the program ends when that form closes.
     Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
@@ -12,7 +12,6 @@ Namespace My
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
             Me.IsSingleInstance = False
             Me.EnableVisualStyles = True
-            Me.SaveMySettingsOnExit = True
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
