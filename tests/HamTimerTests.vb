@@ -30,18 +30,15 @@ Public Class HamTimerViewTests
     Public Sub ViewPresets_SetTheirSizes_AndAreRestoredCheckedAtTheNextStart()
         Ui.Run(Sub()
                    Dim f = FreshHam()
-                   Dim presets = New Dictionary(Of String, Size) From {
-                       {"mnuViewDefault", New Size(335, 184)}, {"mnuViewUtcMini", New Size(155, 105)},
-                       {"mnuViewUtcTime", New Size(335, 105)}, {"mnuViewUtcTimeDate", New Size(335, 131)},
-                       {"mnuViewUtcLocalTimes", New Size(335, 158)}}
-                   For Each preset In presets
-                       Dim item = Function(form As HamTimer.frmMain) DirectCast(form.GetType().GetProperty(preset.Key, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form), ToolStripMenuItem)
-                       item(f).PerformClick()
-                       Assert.Equal(preset.Value, f.Size)
+                   Dim items = Function(form As HamTimer.frmMain) {form.mnuViewDefault, form.mnuViewUtcMini, form.mnuViewUtcTime, form.mnuViewUtcTimeDate, form.mnuViewUtcLocalTimes}
+                   Dim sizes = {New Size(335, 184), New Size(155, 105), New Size(335, 105), New Size(335, 131), New Size(335, 158)}
+                   For i As Integer = 0 To 4
+                       items(f)(i).PerformClick()
+                       Assert.Equal(sizes(i), f.Size)
                        f = RestartHam()
-                       Assert.Equal(preset.Value, f.Size)
-                       Assert.True(item(f).Checked, preset.Key)
-                       Assert.Equal(1, {f.mnuViewDefault, f.mnuViewUtcMini, f.mnuViewUtcTime, f.mnuViewUtcTimeDate, f.mnuViewUtcLocalTimes}.Count(Function(i) i.Checked))
+                       Assert.Equal(sizes(i), f.Size)
+                       Assert.True(items(f)(i).Checked, items(f)(i).Name)
+                       Assert.Equal(1, items(f).Count(Function(item) item.Checked))
                    Next
                End Sub)
     End Sub
@@ -69,7 +66,7 @@ Public Class HamTimerViewTests
                    Dim f = FreshHam()
                    Dim pick = Sub(item As ToolStripMenuItem, c As Color)
                                   f.colordlgColor.Color = c
-                                  Ui.Answer(Sub(d) Ui.Controls(Of Button)(d).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick())
+                                  Ui.Answer(AddressOf Ui.Ok)
                                   item.PerformClick()
                               End Sub
                    pick(f.mnuFilePreferencesUtcLabelColor, Color.Red)

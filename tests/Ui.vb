@@ -123,7 +123,12 @@ Module Ui
     Public Function Enter(text As String) As Action(Of Form)
         Return Sub(f As Form)
                    Controls(Of TextBox)(f).First().Text = text
-                   Controls(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                   Ok(f)
                End Sub
     End Function
+
+    ''' <summary>Presses the window's OK button.</summary>
+    Public Sub Ok(f As Form)
+        Controls(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+    End Sub
 End Module
