@@ -73,7 +73,7 @@ Public Class CustomTimerTests
     End Sub
 
     <Fact>
-    Public Sub StartTimer_WithZeroMinutes_ShowsItsMessageAndStaysOff()
+    Public Sub StartTimer_WithZeroMinutes_ShowsItsMessage_StaysOff_AndLetsTheMinutesBeEntered()
         Ui.Run(Sub()
                    Dim f = FreshTimer()
                    ctmgdblCustomTimerMinutes = 0
@@ -82,14 +82,17 @@ Public Class CustomTimerTests
                    Assert.Equal({"Timer error..."}, captions)
                    Assert.False(f.mnuToolsStartTimer.Checked)
                    Assert.False(f.tmrCustom.Enabled)
+                   Assert.True(f.mnuFileOptionsSelectCountdownTime.Enabled)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub AlarmSound_ChooseSavesAndChecks_TestPlaysIt_AndSoundAlarmIsSaved()
+    Public Sub AlarmSound_TestWithNoneShowsTheError_ChooseSavesAndChecks_TestPlaysIt_AndSoundAlarmIsSaved()
         Ui.Run(Sub()
                    Dim f = FreshTimer()
-                   Ui.Answer(AddressOf Ui.Dismiss)
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss, AddressOf Ui.Dismiss)
+                   f.mnuFileOptionsTestAlarm.PerformClick()
+                   Assert.Equal({" Error testing alarm sound..."}, captions)
                    f.mnuFileOptionsChooseAlarm.PerformClick()
                    Assert.Equal(ctmgstrSoundFilePath & "\Default.wav", CtSettings.CustomAlarm)
                    Assert.True(f.mnuFileOptionsChooseAlarm.Checked)

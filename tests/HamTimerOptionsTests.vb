@@ -93,6 +93,22 @@ Public Class HamTimerOptionsTests
     End Sub
 
     <Fact>
+    Public Sub Options_TestingAMissingSoundFile_ShowsTheError_AndHamTimerKeepsRunning()
+        Ui.Run(Sub()
+                   Dim f = FreshHam(Sub(s) s.IdAlarm = mgstrAppPath & "\Sounds\Missing.wav")
+                   Dim captions As List(Of String) = Nothing
+                   Options(f, Sub(o)
+                                  o.tabOptions.SelectedTab = o.tabOptionsSound
+                                  captions = Ui.Answer(AddressOf Ui.Dismiss)
+                                  o.btnTestIdAlarm.PerformClick()
+                              End Sub)
+                   Assert.Equal({"Play computer audio error..."}, captions)
+                   Ui.Pump(1000)
+                   Assert.True(f.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AlarmClockEntry_GoesHourMinutesAmPmByTab_RefusesEnterAndUnknownEntries_AndStartsTheAlarmOnClose()
         Ui.Run(Sub()
                    Dim f = FreshHam()

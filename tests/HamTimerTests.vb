@@ -27,9 +27,10 @@ End Class
 
 Public Class HamTimerViewTests
     <Fact>
-    Public Sub ViewPresets_SetTheirSizes_AndAreRestoredCheckedAtTheNextStart()
+    Public Sub ViewPresets_TheDefaultShowsTheTimesWhole_EachSetsItsSize_AndIsRestoredCheckedAtTheNextStart()
         Ui.Run(Sub()
                    Dim f = FreshHam()
+                   Assert.All(Ui.Controls(Of TextBox)(f).Where(Function(box) box.Visible), Sub(box) Assert.InRange(box.Right, 0, f.ClientSize.Width))
                    Dim items = Function(form As HamTimer.frmMain) {form.mnuViewDefault, form.mnuViewUtcMini, form.mnuViewUtcTime, form.mnuViewUtcTimeDate, form.mnuViewUtcLocalTimes}
                    Dim sizes = {New Size(335, 184), New Size(155, 105), New Size(335, 105), New Size(335, 131), New Size(335, 158)}
                    For i As Integer = 0 To 4

@@ -322,6 +322,7 @@ Public Class frmCustomTimer
                             & "Please Use menu Setup > Timer to enter the minutes" & _
                             Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "you want the timer to count down.", "Timer error...")
             Me.mnuToolsStartTimer.Checked = False
+            Me.mnuFileOptionsSelectCountdownTime.Enabled = True
         End If
     End Sub
     ''' <summary>
