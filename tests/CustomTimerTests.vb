@@ -69,6 +69,14 @@ Public Class CustomTimerTests
                    Assert.Equal(Color.Red, f.lblTime.BackColor)
                    Assert.True(f.mnuFileOptionsSelectCountdownTime.Enabled)
                    Assert.False(f.tmrCustom.Enabled)
+
+                   ctmgstrCustomAlarm = DefaultWav & ".missing"
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss)
+                   f.mnuToolsStartTimer.PerformClick()
+                   Assert.True(Ui.WaitFor(Function() captions.Count = 1, 8000))
+                   Assert.Equal("Play computer audio error...", captions(0))
+                   Assert.True(Ui.WaitFor(Function() f.lblTime.Text Like "00:00:00:0#", 4000))
+                   f.mnuToolsStartTimer.PerformClick()
                End Sub)
     End Sub
 
@@ -87,14 +95,22 @@ Public Class CustomTimerTests
     End Sub
 
     <Fact>
-    Public Sub AlarmSound_TestWithNoneShowsTheError_ChooseSavesAndChecks_TestPlaysIt_AndSoundAlarmIsSaved()
+    Public Sub AlarmSound_TestWithNoneShowsTheError_CancelKeepsTheAlarm_ChooseSavesAndChecks_TestPlaysIt_AndSoundAlarmIsSaved()
         Ui.Run(Sub()
                    Dim f = FreshTimer()
-                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss, AddressOf Ui.Dismiss)
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss, AddressOf Ui.Dismiss, AddressOf Ui.Dismiss, AddressOf Ui.Open)
                    f.mnuFileOptionsTestAlarm.PerformClick()
                    Assert.Equal({" Error testing alarm sound..."}, captions)
                    f.mnuFileOptionsChooseAlarm.PerformClick()
-                   Assert.Equal(ctmgstrSoundFilePath & "\Default.wav", CtSettings.CustomAlarm)
+                   Assert.Equal("", CtSettings.CustomAlarm)
+                   Assert.False(f.mnuFileOptionsChooseAlarm.Checked)
+                   Dim prefs = CustomTimer.My.MyProject.Forms.frmSetPrefs
+                   prefs.Show()
+                   prefs.btnChooseAlarm.PerformClick()
+                   prefs.Close()
+                   Assert.Equal("", CtSettings.CustomAlarm)
+                   f.mnuFileOptionsChooseAlarm.PerformClick()
+                   Assert.Equal(ctmgstrSoundFilePath.Replace("\", "/") & "/Default.wav", CtSettings.CustomAlarm.Replace("\", "/"))
                    Assert.True(f.mnuFileOptionsChooseAlarm.Checked)
                    Dim played As Long = Programs.Played()
                    f.mnuFileOptionsTestAlarm.PerformClick()

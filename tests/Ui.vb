@@ -91,6 +91,8 @@ Module Ui
                                            f.BeginInvoke(Sub()
                                                              Try
                                                                  reply(window)
+                                                                 ' A file window is shown again by the same form.
+                                                                 seen.Remove(window)
                                                              Catch ex As Exception
                                                                  answerFailure = ExceptionDispatchInfo.Capture(ex)
                                                                  window.Close()
@@ -126,6 +128,11 @@ Module Ui
                    Ok(f)
                End Sub
     End Function
+
+    ''' <summary>Presses the file window's Open button.</summary>
+    Public Sub Open(f As Form)
+        Controls(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+    End Sub
 
     ''' <summary>Presses the window's OK button.</summary>
     Public Sub Ok(f As Form)

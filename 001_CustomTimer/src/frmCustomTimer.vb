@@ -5,8 +5,9 @@ Public Class frmCustomTimer
 #Region "Form Events - Load - Closing"
     Private Sub frmCustomTimer_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         tmrCustom.Dispose()
-        ' The position is saved here and put back on load.
-        My.Settings.CustomWindowXY = Me.Location
+        ' The position is saved here and put back on load; a minimized window gives its normal
+        ' position.
+        My.Settings.CustomWindowXY = If(Me.WindowState = FormWindowState.Normal, Me.Location, Me.RestoreBounds.Location)
         My.Settings.Save()
     End Sub
     Private Sub frmCustomTimer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -74,9 +75,8 @@ Public Class frmCustomTimer
             With dlgOpenFile
                 .InitialDirectory = ctmgstrSoundFilePath
                 .FileName = ctmgstrSoundFilePath & "\Default.wav"
-                ' The dialog result is not checked, so whatever FileName holds after it closes is
-                ' saved.
-                .ShowDialog()
+                ' Cancel keeps the alarm chosen before.
+                If .ShowDialog() <> DialogResult.OK Then Exit Sub
             End With
             ctmgstrCustomAlarm = dlgOpenFile.FileName
             ' Falls back to Default.wav in the Sounds folder, so the saved name is never empty at
@@ -293,8 +293,13 @@ Public Class frmCustomTimer
             If ctmgstrCustomAlarm <> "" Then
                 If My.Settings.SoundCustomAlarm = True Then
                     ' Audio.Play returns straight away and plays in the background, so the flash
-                    ' starts while the sound is still playing.
-                    My.Computer.Audio.Play(ctmgstrCustomAlarm)
+                    ' starts while the sound is still playing. A file that cannot be played is
+                    ' reported, and the countdown goes on.
+                    Try
+                        My.Computer.Audio.Play(ctmgstrCustomAlarm)
+                    Catch ex As Exception
+                        MessageBox.Show("Error encountered playing the Alarm sound..." & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
                 End If
             End If
             If My.Settings.CustomScreenFlash = True Then
@@ -312,11 +317,11 @@ Public Class frmCustomTimer
     Private Sub SetupCustomTimer()
         ctmgtsCustomCountDownFrom = TimeSpan.FromMinutes(ctmgdblCustomTimerMinutes)
         ctmgdtCustomTargetDT = Date.Now.Add(ctmgtsCustomCountDownFrom)
-        ' Zero minutes would expire on the first tick and restart forever, so the timer is stopped
-        ' and the start menu unchecked instead.
-        If ctmgdblCustomTimerMinutes <> 0 Then
+        ' Zero or fewer minutes would expire on the first tick and restart forever, so the timer is
+        ' stopped and the start menu unchecked instead.
+        If ctmgdblCustomTimerMinutes > 0 Then
             tmrCustom.Start()
-        ElseIf ctmgdblCustomTimerMinutes = 0 Then
+        ElseIf ctmgdblCustomTimerMinutes <= 0 Then
             tmrCustom.Stop()
             MessageBox.Show("No minutes to count down!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) _
                             & "Please Use menu Setup > Timer to enter the minutes" & _

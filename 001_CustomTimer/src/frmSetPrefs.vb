@@ -48,6 +48,7 @@ Public Class frmSetPrefs
                 ' Shows the minutes with a " Min." suffix, for example "15 Min.".
                 frmCustomTimer.lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
                 frmCustomTimer.lblTime.BackColor = Color.Yellow
+                lblCountdownTime.Text = ctmgdblCustomTimerMinutes
                 ' Put the amount into My Settings - 15 minutes
                 My.Settings.CustomMinutes = ctmgdblCustomTimerMinutes
                 ' Save the setting
@@ -64,6 +65,7 @@ Public Class frmSetPrefs
                 frmCustomTimer.lblTimeLeft.Text = "Standby:"
                 frmCustomTimer.lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
                 frmCustomTimer.lblTime.BackColor = Color.Yellow
+                lblCountdownTime.Text = ctmgdblCustomTimerMinutes
                 ' Put the amount into My Settings - 15 minutes
                 My.Settings.CustomMinutes = ctmgdblCustomTimerMinutes
                 ' Save the setting
@@ -113,8 +115,8 @@ Public Class frmSetPrefs
             frmCustomTimer.dlgOpenFile.InitialDirectory = ctmgstrSoundFilePath
             ' Set the file name of the default alarm sound *.wav file
             frmCustomTimer.dlgOpenFile.FileName = ctmgstrSoundFilePath & "\Default.wav"
-            ' Show the open dialog
-            frmCustomTimer.dlgOpenFile.ShowDialog()
+            ' Show the open dialog; Cancel keeps the alarm chosen before
+            If frmCustomTimer.dlgOpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             ' Get the alarm file name *.wav file path and name to pass to the module variable
             ctmgstrCustomAlarm = frmCustomTimer.dlgOpenFile.FileName
@@ -130,8 +132,8 @@ Public Class frmSetPrefs
                 ' The short name starts 7 characters after the "Sounds" match, which skips the
                 ' word and the separator after it. Example: "C:\App\Sounds\Bell.wav" has "Sounds"
                 ' at 8, so the name starts at 15 and gives "Bell.wav". If "Sounds" is not found,
-                ' InStr returns 0 and the name starts at the 7th character. Mid$ keeps at most 50
-                ' characters, so longer names are cut off.
+                ' the name is the file's own name. Mid$ keeps at most 50 characters, so longer
+                ' names are cut off.
                 frmCustomTimer.mnuFileOptionsSoundAlarm.Checked = True                     ' Enable check for menu item - Sound Custom Alarm
                 ' find position of the word "Sounds"
                 lngSearchPos = InStr(ctmgstrCustomAlarm, "Sounds")                  ' Try to find the word Sounds in the text string
@@ -141,6 +143,7 @@ Public Class frmSetPrefs
                 intLength = 50                                                       ' Length of text to capture -  50 characters long
                 ' get the *.wav alarm file name
                 strFileName = Mid$(ctmgstrCustomAlarm, intStart, intLength)         ' Assign the text string to a variable - editing the text string
+                If lngSearchPos = 0 Then strFileName = IO.Path.GetFileName(ctmgstrCustomAlarm)
                 ' display file name of where audio alarm file name sound is stored on form
                 lblAlarmFile.Text = strFileName                    ' Change the label to show  the alarm *.wav file name and subfolder
                 ' store the *.wav audio file name to My settings
