@@ -67,16 +67,21 @@ Public Class HamTimerOptionsTests
     End Sub
 
     <Fact>
-    Public Sub Options_ChooseAndTestTheSounds_FallingBackToDefaultWav_AndTestingNoneShowsTheError()
+    Public Sub Options_ChooseAndTestTheSounds_CancelKeepsTheSounds_AndTestingNoneShowsTheError()
         Ui.Run(Sub()
                    Dim f = FreshHam()
                    Dim played As Long = Programs.Played()
                    Dim captions = New List(Of String)
+                   Dim sounds = Function() HamSettings.IdAlarm & "|" & HamSettings.WwvAlarm & "|" & HamSettings.AlarmClockSound
                    Options(f, Sub(o)
                                   o.tabOptions.SelectedTab = o.tabOptionsSound
                                   For Each pair In {({o.btnTestIdAlarm, o.btnSelectIdAlarm}), ({o.btnTestWwvAlarm, o.btnSelectWwvAlarm}), ({o.btnTestAlarmClockAlarm, o.btnSetAlarmClockAlarm})}
-                                      Dim answered = Ui.Answer(AddressOf Ui.Dismiss, AddressOf Ui.Dismiss)
+                                      Dim answered = Ui.Answer(AddressOf Ui.Dismiss, AddressOf Ui.Dismiss, AddressOf Ui.Open)
                                       pair(0).PerformClick()
+                                      Dim kept As String = sounds()
+                                      pair(1).PerformClick()
+                                      Assert.Equal(kept, sounds())
+                                      o.dlgOpenFile.FileName = DefaultWav
                                       pair(1).PerformClick()
                                       pair(0).PerformClick()
                                       captions.Add(answered(0))
@@ -85,8 +90,8 @@ Public Class HamTimerOptionsTests
                                   Click(o.chkSoundIdAlarm)
                               End Sub)
                    Assert.Equal(Enumerable.Repeat("Test alarm failure...", 3), captions)
-                   Dim expected As String = mgstrAppPath & "\Sounds\Default.wav"
-                   Assert.Equal({expected, expected, expected}, {HamSettings.IdAlarm, HamSettings.WwvAlarm, HamSettings.AlarmClockSound})
+                   Dim expected As String = mgstrAppPath.Replace("\", "/") & "/Sounds/Default.wav"
+                   Assert.Equal(String.Join("|", {expected, expected, expected}), sounds().Replace("\", "/"))
                    Assert.True(HamSettings.SoundIdAlarm)
                    Assert.True(Ui.WaitFor(Function() Programs.Played() >= played + 3, 5000))
                End Sub)

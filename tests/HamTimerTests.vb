@@ -128,6 +128,15 @@ Public Class HamTimerReminderTests
                    f.mnuToolsStartId.PerformClick()
                    Assert.Equal("OFF", f.stalblShowIdTimerStatus.Text)
                    Assert.False(f.tmrId.Enabled)
+
+                   mgstrIdAlarm = DefaultWav & ".missing"
+                   HamSettings.ScreenFlashId = False
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss)
+                   f.btnStartId.PerformClick()
+                   Assert.True(Ui.WaitFor(Function() captions.Count = 1, 6000))
+                   Assert.Equal("Play computer audio error...", captions(0))
+                   Assert.True(Ui.WaitFor(Function() f.stalblShowIdTimerStatus.Text Like "00:0[12]", 3000))
+                   f.btnStartId.PerformClick()
                End Sub)
     End Sub
 
@@ -191,6 +200,16 @@ Public Class HamTimerReminderTests
                    Assert.True(Ui.WaitFor(Function() f.stalblShowWwvStatus.Text Like "5#:##", 2000))
                    f.mnuToolsStartWwv.PerformClick()
                    Assert.Equal("OFF", f.stalblShowWwvStatus.Text)
+
+                   mgstrWwvAlarm = DefaultWav & ".missing"
+                   HamSettings.ScreenFlashWwv = False
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss)
+                   f.btnStartWwv.PerformClick()
+                   mgdtWwvTargetDT = Date.Now.AddSeconds(1)
+                   Assert.True(Ui.WaitFor(Function() captions.Count = 1, 5000))
+                   Assert.Equal("Play computer audio error...", captions(0))
+                   Assert.True(Ui.WaitFor(Function() f.stalblShowWwvStatus.Text Like "5#:##", 2000))
+                   f.btnStartWwv.PerformClick()
                End Sub)
     End Sub
 
@@ -209,7 +228,7 @@ Public Class HamTimerReminderTests
     <Fact>
     Public Sub AlarmClock_ArmsWithTheSavedTime_ThenPlaysFlashesAndDisarmsAtThatTime()
         Ui.Run(Sub()
-                   If Date.Now.Second > 56 Then Threading.Thread.Sleep(4000)
+                   If Date.Now.Second > 50 Then Threading.Thread.Sleep(10000)
                    Dim target As String = Format(Date.Now, "h:mm")
                    Dim ampm As String = Format(Date.Now, " tt")
                    Dim f = FreshHam(Sub(s)
@@ -218,6 +237,7 @@ Public Class HamTimerReminderTests
                                         s.AlarmClockSound = DefaultWav
                                         s.SoundAlarmClock = True
                                         s.AlarmClockFlash = True
+                                        s.LocalLblBackColor = Color.LightCoral
                                     End Sub)
                    Assert.True(f.mnuToolsStartAlarmClock.Enabled)
                    Dim flashed = Flashes()
@@ -228,6 +248,15 @@ Public Class HamTimerReminderTests
                    Assert.True(Ui.WaitFor(Function() Not f.mnuToolsStartAlarmClock.Checked, 3000))
                    Assert.True(flashed())
                    Assert.True(Ui.WaitFor(Function() Programs.Played() > played, 3000))
+                   Assert.Equal("HamTimer " & mgstrAppRev, f.Text)
+
+                   mgstrAlarmClockTarget = Format(Date.Now, "h:mm")
+                   mgstrAlarmClockSound = DefaultWav & ".missing"
+                   HamSettings.AlarmClockFlash = False
+                   Dim captions = Ui.Answer(AddressOf Ui.Dismiss)
+                   f.mnuToolsStartAlarmClock.PerformClick()
+                   Assert.True(Ui.WaitFor(Function() Not f.mnuToolsStartAlarmClock.Checked, 3000))
+                   Assert.Equal({"Play computer audio error..."}, captions)
                    Assert.Equal("HamTimer " & mgstrAppRev, f.Text)
                End Sub)
     End Sub

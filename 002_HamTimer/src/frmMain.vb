@@ -18,7 +18,7 @@ Public Class frmMain
         ' written by ResizeEnd or the View items. Only the location is taken from the window.
         Me.Height = My.Settings.WindowHeight
         Me.Width = My.Settings.WindowWidth
-        My.Settings.MainWindowXY = Me.Location
+        My.Settings.MainWindowXY = If(Me.WindowState = FormWindowState.Normal, Me.Location, Me.RestoreBounds.Location)
         My.Settings.Save()
     End Sub
 
@@ -948,7 +948,11 @@ SkipLocalLblBackColor:
                         ' so an empty sound path skips the sound. Audio.Play returns at once and
                         ' plays in the background, so the flash runs during the sound.
                         If My.Settings.SoundIdAlarm = True Then
-                            My.Computer.Audio.Play(mgstrIdAlarm)
+                            Try
+                                My.Computer.Audio.Play(mgstrIdAlarm)
+                            Catch ex As Exception
+                                MessageBox.Show("Error encountered playing the ID Alarm sound..." & vbCrLf & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            End Try
                         End If
                     End If
 
@@ -986,7 +990,11 @@ SkipLocalLblBackColor:
                     'Check Settings for Alarm sound and screen flash here
                     If My.Settings.IdAlarm <> Nothing Then
                         If My.Settings.SoundIdAlarm = True Then
-                            My.Computer.Audio.Play(mgstrIdAlarm)
+                            Try
+                                My.Computer.Audio.Play(mgstrIdAlarm)
+                            Catch ex As Exception
+                                MessageBox.Show("Error encountered playing the ID Alarm sound..." & vbCrLf & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            End Try
                         End If
                     End If
 
@@ -1025,7 +1033,11 @@ SkipLocalLblBackColor:
                 'Check Settings for Alarm sound and screen flash here
                 If My.Settings.WwvAlarm <> Nothing Then
                     If My.Settings.SoundWwvAlarm = True Then
-                        My.Computer.Audio.Play(mgstrWwvAlarm)
+                        Try
+                            My.Computer.Audio.Play(mgstrWwvAlarm)
+                        Catch ex As Exception
+                            MessageBox.Show("Error encountered playing the WWV Alarm sound..." & vbCrLf & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     End If
                 End If
 
@@ -1055,7 +1067,14 @@ SkipLocalLblBackColor:
 
                 If My.Settings.AlarmClockSound <> "" Then
                     If My.Settings.SoundAlarmClock = True Then
-                        My.Computer.Audio.Play(mgstrAlarmClockSound)
+                        ' A sound that cannot be played is reported once; the alarm still flashes
+                        ' and disarms below.
+                        Try
+                            My.Computer.Audio.Play(mgstrAlarmClockSound)
+                        Catch ex As Exception
+                            tmrAlarmClock.Stop()
+                            MessageBox.Show("Error encountered playing the Alarm Clock sound..." & vbCrLf & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     End If
                 End If
 
@@ -1343,12 +1362,13 @@ SkipLocalLblBackColor:
         Dim oNewP As New System.Diagnostics.Process
         Try
             ' CreateNoWindow only applies when UseShellExecute is False. The program is looked for
-            ' beside this application. A start failure is ignored, and the result is always False.
+            ' beside this application. A start failure is shown, and the result is always False.
             oNewP.StartInfo.UseShellExecute = False
             oNewP.StartInfo.FileName = mgstrAppPath & "\CustomTimer.exe"
             oNewP.StartInfo.CreateNoWindow = True
             oNewP.Start()
         Catch ex As Exception
+            MessageBox.Show("Error starting the Custom Timer." & vbNewLine & "The error was: " & ex.Message, "Open Custom Timer error...")
         End Try
         Return False
     End Function

@@ -351,11 +351,10 @@ Public Class frmOptions
         ' Allows the user to select a .wav format audio file that will be played when the ID timer expires
         Try            ' Opens the dialog in the sound file folder.
 
-            ' The dialog result is not checked. A cancel leaves FileName as it was, and an empty
-            ' name falls back to Default.wav in the sound folder, e.g. "C:\Sounds" gives
-            ' "C:\Sounds\Default.wav".
+            ' Cancel keeps the sound chosen before. An empty name falls back to Default.wav in the
+            ' sound folder, e.g. "C:\Sounds" gives "C:\Sounds\Default.wav".
             Me.dlgOpenFile.InitialDirectory = mgstrSoundFilePath
-            dlgOpenFile.ShowDialog()
+            If dlgOpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
             mgstrIdAlarm = dlgOpenFile.FileName          ' Saves as a global string variable
             If mgstrIdAlarm = "" Then
                 mgstrIdAlarm = mgstrSoundFilePath & "\Default.wav"
@@ -391,7 +390,7 @@ Public Class frmOptions
         ' Allows the user to choose a .wav format audio file that will be played when the WWV timer expires
         Try            ' Opens the dialog in the sound file folder.
             Me.dlgOpenFile.InitialDirectory = mgstrSoundFilePath
-            dlgOpenFile.ShowDialog()
+            If dlgOpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
             mgstrWwvAlarm = dlgOpenFile.FileName        ' Saves as a global string variable
             If mgstrWwvAlarm = "" Then
                 mgstrWwvAlarm = mgstrSoundFilePath & "\Default.wav"
@@ -421,7 +420,7 @@ Public Class frmOptions
     Private Sub btnSetAlarmClockAlarm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetAlarmClockAlarm.Click
         Try            ' Opens the dialog in the sound file folder.
             Me.dlgOpenFile.InitialDirectory = mgstrSoundFilePath
-            dlgOpenFile.ShowDialog()
+            If dlgOpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
             mgstrAlarmClockSound = dlgOpenFile.FileName        ' Saves as a global string variable
             If mgstrAlarmClockSound = "" Then
                 mgstrAlarmClockSound = mgstrSoundFilePath & "\Default.wav"
