@@ -28,11 +28,11 @@ Public Class frmCustomTimer
         ElseIf My.Settings.CustomTimerInterval = 1000 Then
             Me.mnuFileOptionsSelectTimerInterval1000.Checked = True
         End If
-        tmrCustom.Interval = CInt(My.Settings.CustomTimerInterval)
+        tmrCustom.Interval = My.Settings.CustomTimerInterval
         'Load Custom timer minutes
         If My.Settings.CustomMinutes <> 0 Then
             ctmgdblCustomTimerMinutes = My.Settings.CustomMinutes
-            lblTime.Text = CStr(ctmgdblCustomTimerMinutes & " Min.")
+            lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
             lblTime.BackColor = Color.Yellow
         ElseIf My.Settings.CustomMinutes = 0 Then
             ctmgdblCustomTimerMinutes = 15
@@ -94,7 +94,7 @@ Public Class frmCustomTimer
                 Me.mnuFileOptionsChooseAlarm.Checked = False
             End If
         Catch ex As Exception
-            MessageBox.Show("Error encountered selecting the Alarm sound..." & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Error details: " & ex.Message, "Selecting audio file error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error encountered selecting the Alarm sound..." & vbCrLf & "Error details: " & ex.Message, "Selecting audio file error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub mnuFileOptionsTestAlarm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOptionsTestAlarm.Click
@@ -104,8 +104,8 @@ Public Class frmCustomTimer
             ' below reports.
             My.Computer.Audio.Play(ctmgstrCustomAlarm)
         Catch ex As Exception
-            MessageBox.Show("Please choose a sound file to test!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & " Click menu: Options > Choose Alarm" & _
-                            Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & _
+            MessageBox.Show("Please choose a sound file to test!" & vbCrLf & " Click menu: Options > Choose Alarm" & _
+                            vbCrLf & vbCrLf & _
                             "Error details are: " & ex.Message, " Error testing alarm sound...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -126,24 +126,24 @@ Public Class frmCustomTimer
         Try
             ' InputBox returns an empty string both on Cancel and on blank input, so both cases
             ' use the 15 minute default.
-            Dim strMinutesEntered As String = InputBox("Enter the number of minutes you want to count down:", "Enter the number of minutes...", CStr(15))
+            Dim strMinutesEntered As String = InputBox("Enter the number of minutes you want to count down:", "Enter the number of minutes...", "15")
             If strMinutesEntered = "" Then
-                MessageBox.Show("You must enter a number only!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Please do not enter a blank space or letters." & _
-                                Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Even if you click the Cancel button, the default time will be 15 minutes.", "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("You must enter a number only!" & vbCrLf & "Please do not enter a blank space or letters." & _
+                                vbCrLf & "Even if you click the Cancel button, the default time will be 15 minutes.", "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ctmgdblCustomTimerMinutes = 15
                 lblTimeLeft.Text = "Standby:"
-                lblTime.Text = CStr(ctmgdblCustomTimerMinutes & " Min.")
+                lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
                 lblTime.BackColor = Color.Yellow
                 My.Settings.CustomMinutes = ctmgdblCustomTimerMinutes
                 My.Settings.Save()
                 Me.mnuFileOptionsSelectCountdownTime.Checked = False
                 Exit Sub
             ElseIf strMinutesEntered.Length = 0 Then
-                MessageBox.Show("You must enter a number only!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Please do not enter a blank space or letters." & _
-                                Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Even if you click the Cancel button, the default time will be 15 minutes.", "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("You must enter a number only!" & vbCrLf & "Please do not enter a blank space or letters." & _
+                                vbCrLf & "Even if you click the Cancel button, the default time will be 15 minutes.", "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ctmgdblCustomTimerMinutes = 15
                 lblTimeLeft.Text = "Standby:"
-                lblTime.Text = CStr(ctmgdblCustomTimerMinutes & " Min.")
+                lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
                 lblTime.BackColor = Color.Yellow
                 My.Settings.CustomMinutes = ctmgdblCustomTimerMinutes
                 My.Settings.Save()
@@ -155,14 +155,14 @@ Public Class frmCustomTimer
                 ctmgdblCustomTimerMinutes = CDbl(strMinutesEntered)
                 lblTimeLeft.Text = "Standby:"
                 ' For example 15 shows as "15 Min.".
-                lblTime.Text = CStr(ctmgdblCustomTimerMinutes & " Min.")
+                lblTime.Text = ctmgdblCustomTimerMinutes & " Min."
                 lblTime.BackColor = Color.Yellow
                 My.Settings.CustomMinutes = ctmgdblCustomTimerMinutes
                 My.Settings.Save()
             End If
         Catch ex As Exception
-            MessageBox.Show("You must enter a number only!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Please do not enter a blank space or letters." & _
-                            Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Error details: " & ex.Message, "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("You must enter a number only!" & vbCrLf & "Please do not enter a blank space or letters." & _
+                            vbCrLf & vbCrLf & "Error details: " & ex.Message, "Countdown timer minutes entry problem...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.mnuFileOptionsSelectCountdownTime.Checked = False
         End Try
     End Sub
@@ -280,11 +280,11 @@ Public Class frmCustomTimer
     ''' </summary>
     Private Sub tmrCustom_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrCustom.Tick
         'If all menus and timer selections are correct, start this timer and count down
-        Dim ctmdtimeNow As TimeSpan = ctmgdtCustomTargetDT.Subtract(Date.Now)
-        If ctmdtimeNow.TotalMilliseconds > 0 Then
+        Dim ctmtsTimeLeft As TimeSpan = ctmgdtCustomTargetDT.Subtract(Date.Now)
+        If ctmtsTimeLeft.TotalMilliseconds > 0 Then
             ' Colons are escaped because custom TimeSpan formats need literal characters quoted;
             ' 15 minutes shows as 00:00:15:00.
-            lblTime.Text = ctmdtimeNow.ToString("dd\:hh\:mm\:ss")
+            lblTime.Text = ctmtsTimeLeft.ToString("dd\:hh\:mm\:ss")
         Else
             lblTime.Text = "OFF"
             ' Stopping first keeps ticks from running while the alarm plays and the window
@@ -298,7 +298,7 @@ Public Class frmCustomTimer
                     Try
                         My.Computer.Audio.Play(ctmgstrCustomAlarm)
                     Catch ex As Exception
-                        MessageBox.Show("Error encountered playing the Alarm sound..." & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Error encountered playing the Alarm sound..." & vbCrLf & "Error details: " & ex.Message, "Play computer audio error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
             End If
@@ -323,9 +323,9 @@ Public Class frmCustomTimer
             tmrCustom.Start()
         ElseIf ctmgdblCustomTimerMinutes <= 0 Then
             tmrCustom.Stop()
-            MessageBox.Show("No minutes to count down!" & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) _
+            MessageBox.Show("No minutes to count down!" & vbCrLf & vbCrLf _
                             & "Please Use menu Setup > Timer to enter the minutes" & _
-                            Microsoft.VisualBasic.Chr(13) & Microsoft.VisualBasic.Chr(10) & "you want the timer to count down.", "Timer error...")
+                            vbCrLf & "you want the timer to count down.", "Timer error...")
             Me.mnuToolsStartTimer.Checked = False
             Me.mnuFileOptionsSelectCountdownTime.Enabled = True
         End If

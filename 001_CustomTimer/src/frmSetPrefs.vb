@@ -105,7 +105,7 @@ Public Class frmSetPrefs
     ''' My.Settings.CustomAlarm, and the short name goes to CustomAlarmName.
     ''' </summary>
     Private Sub btnChooseAlarm_Click(sender As Object, e As EventArgs) Handles btnChooseAlarm.Click
-        Dim lngSearchPos As Integer
+        Dim intSearchPos As Integer
         Dim intStart As Integer
         Dim intLength As Integer
         Dim strFileName As String
@@ -136,14 +136,14 @@ Public Class frmSetPrefs
                 ' names are cut off.
                 frmCustomTimer.mnuFileOptionsSoundAlarm.Checked = True                     ' Enable check for menu item - Sound Custom Alarm
                 ' find position of the word "Sounds"
-                lngSearchPos = InStr(ctmgstrCustomAlarm, "Sounds")                  ' Try to find the word Sounds in the text string
+                intSearchPos = InStr(ctmgstrCustomAlarm, "Sounds")                  ' Try to find the word Sounds in the text string
                 ' get start location of where the word Sounds is
-                intStart = lngSearchPos + 7                                         ' Get the start of the search position
+                intStart = intSearchPos + 7                                         ' Get the start of the search position
                 ' get length of characters to grab
                 intLength = 50                                                       ' Length of text to capture -  50 characters long
                 ' get the *.wav alarm file name
                 strFileName = Mid$(ctmgstrCustomAlarm, intStart, intLength)         ' Assign the text string to a variable - editing the text string
-                If lngSearchPos = 0 Then strFileName = IO.Path.GetFileName(ctmgstrCustomAlarm)
+                If intSearchPos = 0 Then strFileName = IO.Path.GetFileName(ctmgstrCustomAlarm)
                 ' display file name of where audio alarm file name sound is stored on form
                 lblAlarmFile.Text = strFileName                    ' Change the label to show  the alarm *.wav file name and subfolder
                 ' store the *.wav audio file name to My settings
