@@ -76,7 +76,7 @@ Public Class HamTimerViewTests
                    pick(f.mnuFilePreferencesLocalLabelColor, Color.Green)
                    pick(f.mnuFilePreferencesLocalTimeColor, Color.Orange)
                    pick(f.mnuFilePreferencesLocalTimeBackground, Color.Navy)
-                   pick(f.mnuFileOptionsLocalLabelBackColor, Color.Plum)
+                   pick(f.mnuFilePreferencesLocalLabelBackColor, Color.Plum)
                    Assert.Equal(Color.Red.ToArgb, f.lblUtcDate.ForeColor.ToArgb)
                    Assert.Equal(Color.Blue.ToArgb, f.txtUtcTime.ForeColor.ToArgb)
                    Assert.Equal(Color.White.ToArgb, f.txtUtcDate.BackColor.ToArgb)

@@ -21,7 +21,7 @@ Public Class frmConvert
     End Sub
 
     Private Sub frmConvert_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' An empty string goes through the first branch of cboSelectUtcHour_TextChanged, which
+        ' An empty string goes through the first branch of cboUtcHour_TextChanged, which
         ' blanks both result labels.
         cboUtcHour.Text = ""
     End Sub
@@ -369,7 +369,7 @@ Public Class frmConvert
     ''' exact strings in the list produce a result. Anything else typed, and the "Select UTC Hour"
     ''' placeholder, matches no branch and changes nothing.
     ''' </summary>
-    Private Sub cboSelectUtcHour_TextChanged(sender As Object, e As System.EventArgs) Handles cboUtcHour.TextChanged
+    Private Sub cboUtcHour_TextChanged(sender As Object, e As System.EventArgs) Handles cboUtcHour.TextChanged
         ' Both the empty item at the top of the list and the reset in frmConvert_FormClosing land
         ' here.
         If cboUtcHour.Text = "" Then

@@ -43,7 +43,7 @@ Partial Class frmMain
         Me.mnuFilePreferencesResetLocalDefaults = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFilePreferencesSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFilePreferencesSeparator7 = New System.Windows.Forms.ToolStripSeparator()
-        Me.mnuFileOptionsLocalLabelBackColor = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFilePreferencesLocalLabelBackColor = New System.Windows.Forms.ToolStripMenuItem()
         Me.MnuFilePreferencesResetTimeLabelBackground = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem()
@@ -134,7 +134,7 @@ Partial Class frmMain
         '
         'mnuFilePreferences
         '
-        Me.mnuFilePreferences.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnufilePreferencesSeparator2, Me.mnuFilePreferencesUtcLabelColor, Me.mnuFilePreferencesUtcTimeColor, Me.mnuFilePreferencesUtcTimeBackground, Me.mnufilePreferencesSeparator1, Me.mnuFilePreferencesResetUtcDefaults, Me.mnuFilePreferencesSeparator4, Me.mnufilePreferencesSeparator3, Me.mnuFilePreferencesLocalLabelColor, Me.mnuFilePreferencesLocalTimeColor, Me.mnuFilePreferencesLocalTimeBackground, Me.mnuFilePreferencesSeparator5, Me.mnuFilePreferencesResetLocalDefaults, Me.mnuFilePreferencesSeparator6, Me.mnuFilePreferencesSeparator7, Me.mnuFileOptionsLocalLabelBackColor, Me.MnuFilePreferencesResetTimeLabelBackground})
+        Me.mnuFilePreferences.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnufilePreferencesSeparator2, Me.mnuFilePreferencesUtcLabelColor, Me.mnuFilePreferencesUtcTimeColor, Me.mnuFilePreferencesUtcTimeBackground, Me.mnufilePreferencesSeparator1, Me.mnuFilePreferencesResetUtcDefaults, Me.mnuFilePreferencesSeparator4, Me.mnufilePreferencesSeparator3, Me.mnuFilePreferencesLocalLabelColor, Me.mnuFilePreferencesLocalTimeColor, Me.mnuFilePreferencesLocalTimeBackground, Me.mnuFilePreferencesSeparator5, Me.mnuFilePreferencesResetLocalDefaults, Me.mnuFilePreferencesSeparator6, Me.mnuFilePreferencesSeparator7, Me.mnuFilePreferencesLocalLabelBackColor, Me.MnuFilePreferencesResetTimeLabelBackground})
         Me.mnuFilePreferences.Name = "mnuFilePreferences"
         Me.mnuFilePreferences.Size = New System.Drawing.Size(154, 24)
         Me.mnuFilePreferences.Text = "Preferences"
@@ -222,11 +222,11 @@ Partial Class frmMain
         Me.mnuFilePreferencesSeparator7.Name = "mnuFilePreferencesSeparator7"
         Me.mnuFilePreferencesSeparator7.Size = New System.Drawing.Size(378, 6)
         '
-        'mnuFileOptionsLocalLabelBackColor
+        'mnuFilePreferencesLocalLabelBackColor
         '
-        Me.mnuFileOptionsLocalLabelBackColor.Name = "mnuFileOptionsLocalLabelBackColor"
-        Me.mnuFileOptionsLocalLabelBackColor.Size = New System.Drawing.Size(381, 24)
-        Me.mnuFileOptionsLocalLabelBackColor.Text = "Local Time Label Background for Alarm Clock"
+        Me.mnuFilePreferencesLocalLabelBackColor.Name = "mnuFilePreferencesLocalLabelBackColor"
+        Me.mnuFilePreferencesLocalLabelBackColor.Size = New System.Drawing.Size(381, 24)
+        Me.mnuFilePreferencesLocalLabelBackColor.Text = "Local Time Label Background for Alarm Clock"
         '
         'MnuFilePreferencesResetTimeLabelBackground
         '
@@ -755,7 +755,7 @@ Partial Class frmMain
     Friend WithEvents mnuFilePreferencesSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFilePreferencesSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuFilePreferencesSeparator6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mnuFileOptionsLocalLabelBackColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePreferencesLocalLabelBackColor As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFilePreferencesSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MnuFilePreferencesResetTimeLabelBackground As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnStartId As System.Windows.Forms.Button

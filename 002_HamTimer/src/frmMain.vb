@@ -371,7 +371,7 @@ SkipLocalLblBackColor:
         My.Settings.UtcBackColor = Color.Black
         My.Settings.Save()
     End Sub
-    Private Sub mnuFilePreferencesClockLabelColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreferencesUtcLabelColor.Click
+    Private Sub mnuFilePreferencesUtcLabelColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreferencesUtcLabelColor.Click
         If colordlgColor.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
         Else
             lblUtcTime.ForeColor = colordlgColor.Color
@@ -448,7 +448,7 @@ SkipLocalLblBackColor:
         End If
         My.Settings.Save()
     End Sub
-    Private Sub mnuFileOptionsLocalLabelBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOptionsLocalLabelBackColor.Click
+    Private Sub mnuFilePreferencesLocalLabelBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePreferencesLocalLabelBackColor.Click
 
         ''apply the new background to the label right away only while the alarm is on
         If mnuToolsStartAlarmClock.Checked = True Then
@@ -840,16 +840,6 @@ SkipLocalLblBackColor:
     End Sub
 
     Private Sub tmrClock_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrClock.Tick
-
-        Dim c As New DateTime
-        Dim Day, Month, Year As String
-
-
-        c = DateTime.Now
-
-        Day = DateTime.UtcNow.Day
-        Month = DateTime.UtcNow.Month
-        Year = DateTime.UtcNow.Year
 
         ''''***** Local Time *****
         Me.txtLocalDate.Text = FormatDateTime(DateTime.Now, DateFormat.LongDate)
